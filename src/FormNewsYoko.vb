@@ -53,7 +53,10 @@ Public Class FormNewsYoko
 
         'データがなければ、RSSを取得する
         If NowIndex > rssData.Length - 1 Then
-            If Not GetRss() Then Me.Close()
+            If Not GetRss() Then
+                Me.Close()
+                Return
+            End If
             NowIndex = 0
         End If
 
@@ -111,7 +114,10 @@ Public Class FormNewsYoko
     ''' <summary>最新の情報に更新する</summary>
     Private Sub menuItemNewData_Click(sender As Object, e As EventArgs) Handles menuItemNewData.Click
         lblMessage.Left = Width
-        If Not GetRss() Then Me.Close()
+        If Not GetRss() Then
+            Me.Close()
+            Return
+        End If
         ChangeShowData()
     End Sub
 
