@@ -21,7 +21,7 @@ mkdir -p "$run/tmp"
 ln -sfn "$stubs/feeds" "$run/feeds"
 cp "$stubs/nginx.conf" "$run/nginx.conf"
 if [ ! -f "$run/cert.pem" ]; then
-    openssl req -x509 -newkey rsa:2048 -nodes -days 3650 -subj "/CN=LEDNews stub CA" \
+    openssl req -x509 -newkey rsa:2048 -nodes -days 3650 -subj "/CN=LEDNews stub CA $(date +%s)" \
         -keyout "$run/ca.key" -out "$run/ca.pem" 2>/dev/null
     openssl req -newkey rsa:2048 -nodes -subj "/CN=news.yahoo.co.jp" \
         -keyout "$run/key.pem" -out "$run/cert.csr" 2>/dev/null
