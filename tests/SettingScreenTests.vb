@@ -2,10 +2,6 @@
 Public Class SettingScreenTests
     Inherits TestHelpers
 
-    Private Shared Function Rows(form As FormSetting) As DataRowCollection
-        Return CType(form.DgvRss.DataSource, DataTable).Rows
-    End Function
-
     <Fact>
     Public Sub StartShowsTheSavedChoicesAndWaitsOnAFirstStart()
         SaveSettings(Sub()

@@ -47,11 +47,15 @@ Public MustInherit Class TestHelpers
     Protected Function OpenSetting(Optional choose As Action = Nothing) As FormSetting
         SaveSettings(choose)
         Dim form As New FormSetting()
-        Dim rows = CType(form.DgvRss.DataSource, DataTable).Rows
-        rows(0)("url") = FeedA
-        rows(8)("url") = FeedB
+        Rows(form)(0)("url") = FeedA
+        Rows(form)(8)("url") = FeedB
         form.Show()
         Return form
+    End Function
+
+    ''' <summary>The rows of the settings screen's feed table.</summary>
+    Protected Shared Function Rows(form As FormSetting) As DataRowCollection
+        Return CType(form.DgvRss.DataSource, DataTable).Rows
     End Function
 
     ''' <summary>Presses 表示 and returns the ticker it opened, its timer stopped.</summary>
