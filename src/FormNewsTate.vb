@@ -22,8 +22,8 @@ Public Class FormNewsTate
         ChangeShowData()
         Me.lblMessage.Controls.Add(Me.picLed)
         ChangeTopMostItem()
-        Me.lblMessage.Top = Me.Height
         Me.Height = My.Settings.formHeight_Tate
+        Me.lblMessage.Top = Me.Height
         AddHandler Me.SizeChanged, AddressOf FormNewsTate_SizeChanged
         ' A negative coordinate means no saved location, so CenterScreen is kept.
         If My.Settings.formLocation_Tate.X > -1 AndAlso

@@ -12,9 +12,9 @@ Public Class FormNewsYoko
         ' label in ChangeShowData, so clicks and drags anywhere on the text reach picLed.
         lblMessage.Controls.Add(picLed)
         Call ChangeTopMostItem()
-        lblMessage.Left = Width
 
         Width = My.Settings.formWidth_Yoko
+        lblMessage.Left = Width
         ' Added only after the saved width is applied, so the load-time resize is not written
         ' back.
         AddHandler SizeChanged, AddressOf FormNewsYoko_SizeChanged
