@@ -20,12 +20,12 @@ Public Class FormSetting
             '分割Lablelにピクチャーを乗せる
             LblTitleWidth.Controls.Add(PicLedWidth)
             ' The picture now lives inside the label, so its Transparent back colour shows the
-            ' label, and its coordinates are relative to the label. A Top of 3 puts it 3 px below
-            ' the label's top edge.
-            PicLedWidth.Top = LblTitleWidth.Top
+            ' label, and its coordinates are relative to the label. A Top of 0 puts it on the
+            ' label's top edge.
+            PicLedWidth.Top = 0
             PicLedWidth.Width = LblTitleWidth.Width
             LblTitleHeight.Controls.Add(PicLedHeight)
-            PicLedHeight.Top = LblTitleHeight.Top
+            PicLedHeight.Top = 0
             PicLedHeight.Width = LblTitleHeight.Width
             PicLedHeight.Height = LblTitleHeight.Height
 
