@@ -134,7 +134,7 @@ Public Class FormNewsTate
         Me.Close()
     End Sub
 
-    Private Sub Label1_MouseDown(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseDown, picLed.MouseDown
+    Private Sub picLed_MouseDown(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseDown, picLed.MouseDown
         'マウスの左ボタンが押されているか調べる
         If (e.Button And System.Windows.Forms.MouseButtons.Left) =
             System.Windows.Forms.MouseButtons.Left Then
@@ -145,7 +145,7 @@ Public Class FormNewsTate
         End If
     End Sub
 
-    Private Sub Label1_MouseMove(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseMove, picLed.MouseMove
+    Private Sub picLed_MouseMove(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseMove, picLed.MouseMove
         '押されているボタンに左ボタンが含まれているか調べる
         If (e.Button And System.Windows.Forms.MouseButtons.Left) = System.Windows.Forms.MouseButtons.Left Then
             ' Moving by the pointer's offset from the press point keeps the grabbed spot under the

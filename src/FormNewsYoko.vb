@@ -130,7 +130,7 @@ Public Class FormNewsYoko
 #Region "マウスイベント"
 
     Dim mousePoint As Point
-    Private Sub Label1_MouseDown(sender As Object, e As Windows.Forms.MouseEventArgs) Handles Me.MouseDown, picLed.MouseDown
+    Private Sub picLed_MouseDown(sender As Object, e As Windows.Forms.MouseEventArgs) Handles Me.MouseDown, picLed.MouseDown
         If (e.Button And MouseButtons.Left) = MouseButtons.Left Then
             ' Keeps the grab point under the cursor while dragging. Scrolling pauses until
             ' MouseUp.
@@ -139,7 +139,7 @@ Public Class FormNewsYoko
         End If
     End Sub
 
-    Private Sub Label1_MouseMove(sender As Object, e As Windows.Forms.MouseEventArgs) Handles Me.MouseMove, picLed.MouseMove
+    Private Sub picLed_MouseMove(sender As Object, e As Windows.Forms.MouseEventArgs) Handles Me.MouseMove, picLed.MouseMove
         If (e.Button And MouseButtons.Left) = MouseButtons.Left Then
             Left += (e.X - mousePoint.X)
             Top += (e.Y - mousePoint.Y)
