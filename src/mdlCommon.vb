@@ -25,14 +25,14 @@ Module mdlCommon
             ' rssData(0).
             rssData = Nothing
             isCheck = True
-            Dim rowed As DataRow
-            For Each rowed In CType(FrmSetting.DgvRss.DataSource, DataTable).Rows
+            Dim row As DataRow
+            For Each row In CType(FrmSetting.DgvRss.DataSource, DataTable).Rows
                 ' The show column must parse as True or False. Any other text throws into the
                 ' catch.
-                If Boolean.Parse(rowed("show").ToString) = True Then
+                If Boolean.Parse(row("show").ToString) = True Then
                     ReDim Preserve rssURL(i)
-                    rssURL(i).title = rowed("title").ToString
-                    rssURL(i).url = rowed("url").ToString
+                    rssURL(i).title = row("title").ToString
+                    rssURL(i).url = row("url").ToString
 
                     i += 1
                     isCheck = False
