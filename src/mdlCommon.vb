@@ -19,7 +19,6 @@ Module mdlCommon
             NowIndex = -1
             ' NowIndex -1 makes the next ChangeShowData start from entry 0.
             ReDim rssURL(i)
-            rssData = Nothing
 
             ' rssData must be Nothing here so the first title found starts a new array with ReDim
             ' rssData(0).
