@@ -86,9 +86,7 @@ Public Class FormNewsYoko
                 End If
             End If
         Catch ex As Exception
-            MessageBox.Show("エラーが発生しました。" + vbCrLf +
-                            "----------------------" + vbCrLf +
-                            ex.ToString, "エラー", MessageBoxButtons.OK, MessageBoxIcon.Hand)
+            MessageBox.Show(ERR_MSG & ex.ToString, ERR_MSG_TITLE, MessageBoxButtons.OK, MessageBoxIcon.Hand)
         End Try
     End Sub
 

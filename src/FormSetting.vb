@@ -182,7 +182,7 @@ Public Class FormSetting
 
         Catch ex As Exception
             'エラー時の処理
-            MessageBox.Show("エラーが発生しました。" & vbCrLf & "----------------------" & vbCrLf & ex.ToString, "エラー", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(ERR_MSG & ex.ToString, ERR_MSG_TITLE, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
     End Sub
@@ -245,7 +245,7 @@ Public Class FormSetting
             Me.Hide()
         Catch ex As Exception
             'エラー時の処理
-            MessageBox.Show("エラーが発生しました。" & vbCrLf & "----------------------" & vbCrLf & ex.ToString, "エラー", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(ERR_MSG & ex.ToString, ERR_MSG_TITLE, MessageBoxButtons.OK, MessageBoxIcon.Error)
         Finally
             ' This also runs when GetRss fails and Exit Sub leaves the Try, so the cursor and
             ' loading label are always reset.
@@ -283,7 +283,7 @@ Public Class FormSetting
             Process.Start(LinkWebSite.Text)
         Catch ex As Exception
             'エラー時の処理
-            MessageBox.Show("エラーが発生しました。" & vbCrLf & "----------------------" & vbCrLf & ex.ToString, "エラー", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(ERR_MSG & ex.ToString, ERR_MSG_TITLE, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 

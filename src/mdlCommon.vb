@@ -94,7 +94,7 @@ Module mdlCommon
             Next
         Catch ex As Exception
             ' Names the feed and URL that were being read when the error occurred.
-            MessageBox.Show("エラーが発生しました。" & vbCrLf & "----------------------" & vbCrLf & vbCrLf &
+            MessageBox.Show(ERR_MSG & vbCrLf &
                             "RSSデータが読み込めませんでした。インターネットに接続可能か確認してください。" &
                             "時間を空けて再度実行してください。" & vbCrLf &
                             "(インターネットに接続できているにもかかわらずこのエラーが表示されている場合は、" &
