@@ -149,10 +149,8 @@ Public Class FormSetting
             RdoYellow.Checked = True    'デフォルト
             RdoGreen.Checked = True
             '保存色を設定する
-            Dim savedColor As Color = My.Settings.color
-
             ' If the saved colour equals none of the three, the green chosen above stays.
-            Select Case savedColor
+            Select Case My.Settings.color
                 Case GREEN
                     RdoGreen.Checked = True
                 Case ORANGE
