@@ -1,4 +1,4 @@
-''' <summary>The settings screen: jobs 1 to 4, 10 and 11 of ../shared/PLAN.md.</summary>
+''' <summary>The settings screen: start, feed selection, colour, 表示, the web-site link and saving.</summary>
 Public Class SettingScreenTests
     Inherits TestHelpers
 

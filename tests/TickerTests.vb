@@ -1,4 +1,4 @@
-''' <summary>The tickers: jobs 5 to 9 of ../shared/PLAN.md.</summary>
+''' <summary>The tickers: scrolling, the vertical layout, the menu, double-click and dragging.</summary>
 Public Class TickerTests
     Inherits TestHelpers
 
