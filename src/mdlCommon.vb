@@ -11,7 +11,7 @@ Module mdlCommon
     Public Function GetRss() As Boolean
         Dim i As Integer = 0
         Dim titleFlag As Integer = 0
-        Dim isCheck As Boolean
+        Dim noneChecked As Boolean
         Dim nowTarget As String = ""
         Dim nowURL As String = ""
         Try
@@ -23,7 +23,7 @@ Module mdlCommon
             ' rssData must be Nothing here so the first title found starts a new array with ReDim
             ' rssData(0).
             rssData = Nothing
-            isCheck = True
+            noneChecked = True
             Dim row As DataRow
             For Each row In CType(FrmSetting.DgvRss.DataSource, DataTable).Rows
                 ' The show column must parse as True or False. Any other text throws into the
@@ -34,11 +34,11 @@ Module mdlCommon
                     rssURL(i).url = row("url").ToString
 
                     i += 1
-                    isCheck = False
+                    noneChecked = False
                 End If
             Next
             '何も選択していない場合
-            If isCheck = True Then
+            If noneChecked = True Then
                 MessageBox.Show("どれか１つは必ず対象を選択してください。", "情報", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Return False
             End If
